@@ -1,0 +1,2 @@
+<%@ Page Theme="OrangeTheme" %>
+<html><head runat="server"></head></html>
